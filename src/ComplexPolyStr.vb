@@ -14,6 +14,7 @@ Public Class ComplexPolyStr
         Return New ExprStr(Regex.Split(str, "(?<=[^-+^*/(])(?=[-+])")(i))
     End Function
 
+    ' The constants pi and e are not variables.
     Public Function hasVariableNoConst() As Boolean
         Return str.Replace("pi", "") Like "*[a-df-zA-Z]*"
     End Function
